@@ -89,6 +89,7 @@ Partial Class frmMain
         '
         Me.ToolStripContainer.TopToolStripPanel.Controls.Add(Me.menuMain)
         Me.ToolStripContainer.TopToolStripPanel.Controls.Add(Me.toolMain)
+        Me.ToolStripContainer.TopToolStripPanel.AutoSize = False
         '
         'statusMain
         '

@@ -26,7 +26,7 @@ Public Class frmMain
     Private Sub btnConnectDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectDB.Click
         ' The grid is emptied and repainted before the dialog opens. If the dialog is cancelled,
         ' the old path stays and ConnectDB reconnects to it.
-        Me.dgvAccessData.DataSource = ""
+        Me.dgvAccessData.DataSource = Nothing
         Application.DoEvents()
         GetAccessFileName()
         Application.DoEvents()
@@ -40,12 +40,12 @@ Public Class frmMain
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub listbTable_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listbTable.DoubleClick
-        Me.dgvAccessData.DataSource = ""
+        Me.dgvAccessData.DataSource = Nothing
         Application.DoEvents()
         DispAccessData(Me.listbTable.Text)
     End Sub
     Private Sub listbQuery_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listbQuery.DoubleClick
-        Me.dgvAccessData.DataSource = ""
+        Me.dgvAccessData.DataSource = Nothing
         Application.DoEvents()
         DispAccessData(Me.listbQuery.Text)
     End Sub
@@ -86,7 +86,7 @@ Handles dgvAccessData.CellPainting
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub toolMainConnectAccess_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles toolMainConnectAccess.Click
-        Me.dgvAccessData.DataSource = ""
+        Me.dgvAccessData.DataSource = Nothing
         Application.DoEvents()
         ConnectDB()
 
@@ -99,7 +99,7 @@ Handles dgvAccessData.CellPainting
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub toolSetAccessFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolSetAccessFile.Click
-        Me.dgvAccessData.DataSource = ""
+        Me.dgvAccessData.DataSource = Nothing
         Application.DoEvents()
         GetAccessFileName()
         Application.DoEvents()
