@@ -13,10 +13,6 @@ Public Class dialogSearch
         If strSearchWord.Length = 0 Then
             Exit Sub
         End If
-        ' A word ending in \, [, ( or ) returns here with no search and no not-found message.
-        If strSearchWord.Substring(strSearchWord.Length - 1, 1) = "\" Or strSearchWord.Substring(strSearchWord.Length - 1, 1) = "[" Or strSearchWord.Substring(strSearchWord.Length - 1, 1) = "(" Or strSearchWord.Substring(strSearchWord.Length - 1, 1) = ")" Then
-            Exit Sub
-        End If
 
         ' Any direction text other than "下" searches upward, because the combo text is checked,
         ' not its index.

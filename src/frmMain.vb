@@ -151,10 +151,10 @@ Handles dgvAccessData.CellPainting
         Me.listbQuery.Items.Clear()
 
         '　拡張子を取得する
-        strExtension = System.IO.Path.GetExtension(txtConnectDB.Text)
+        strExtension = System.IO.Path.GetExtension(txtConnectDB.Text).ToLower()
 
-        ' The comparison is case-sensitive, so a path ending in ".MDB" exits here with both lists
-        ' already cleared. DispAccessData keeps the same mapping, and the two must match.
+        ' The extension is compared in lower case, so ".MDB" maps as ".mdb". DispAccessData keeps
+        ' the same mapping, and the two must match.
         Select Case strExtension
             Case ".mdb"
                 strConnectType = "Microsoft.Jet.OLEDB.4.0"
@@ -233,7 +233,7 @@ Handles dgvAccessData.CellPainting
         Dim strExtension As String
 
         '　拡張子を取得する
-        strExtension = System.IO.Path.GetExtension(txtConnectDB.Text)
+        strExtension = System.IO.Path.GetExtension(txtConnectDB.Text).ToLower()
 
         Select Case strExtension
             Case ".mdb"
