@@ -64,6 +64,7 @@ Friend Module MdbTools
         Dim bytKey() As Byte = {&HC7, &HDA, &H39, &H6B}
         Dim bytMask() As Byte
         Dim intState(255) As Integer
+        Dim intSwap As Integer
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
@@ -78,13 +79,13 @@ Friend Module MdbTools
         Next
         For i = 0 To 255
             j = (j + intState(i) + bytKey(i Mod 4)) And 255
-            k = intState(i) : intState(i) = intState(j) : intState(j) = k
+            intSwap = intState(i) : intState(i) = intState(j) : intState(j) = intSwap
         Next
         i = 0 : j = 0
         For k = 0 To If(bytPage(&H14) = 0, 125, 127)
             i = (i + 1) And 255
             j = (j + intState(i)) And 255
-            Dim intSwap As Integer = intState(i) : intState(i) = intState(j) : intState(j) = intSwap
+            intSwap = intState(i) : intState(i) = intState(j) : intState(j) = intSwap
             bytPage(&H18 + k) = bytPage(&H18 + k) Xor intState((intState(i) + intState(j)) And 255)
         Next
 

@@ -22,12 +22,13 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
             Dim strPath As String = AccessTableViewer.MdbTools.Open(myConnection.ConnectionString)
-            Dim strName As String = Mid(strSelectText, 16, Len(strSelectText) - 16).Replace("]]", "]")
             Dim myTable As New DataTable(srcTable)
 
             If Not strSelectText.StartsWith("select * from [") Or Not strSelectText.EndsWith("]") Then
                 Throw New Exception("SQL ステートメントが正しくありません。: " & strSelectText)
-            ElseIf Array.IndexOf(AccessTableViewer.MdbTools.List(strPath, "table"), strName) >= 0 Then
+            End If
+            Dim strName As String = Mid(strSelectText, 16, Len(strSelectText) - 16).Replace("]]", "]")
+            If Array.IndexOf(AccessTableViewer.MdbTools.List(strPath, "table"), strName) >= 0 Then
                 Using myParser As New FileIO.TextFieldParser(New IO.StringReader(AccessTableViewer.MdbTools.Run("mdb-export", strPath, strName)))
                     myParser.SetDelimiters(",")
                     For Each strColumn As String In myParser.ReadFields()
