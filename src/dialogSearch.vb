@@ -97,7 +97,7 @@ Public Class dialogSearch
         End If
         If Me.rbSearchCond02.Checked Then
             'アクティブ行を検索対象
-            intStartRow = frmMain.dgvAccessData.CurrentRow.Index
+            If frmMain.dgvAccessData.CurrentRow IsNot Nothing Then intStartRow = frmMain.dgvAccessData.CurrentRow.Index
         End If
         ' Continues past the last hit, e.g. last hit row 7 gives 8 downward or 6 upward.
         If Me.rbSearchCond03.Checked Then
@@ -131,7 +131,7 @@ Public Class dialogSearch
             End If
             If Me.rbSearchCond02.Checked Then
                 'アクティブ行を検索対象
-                intStartRow = frmMain.dgvAccessData.CurrentRow.Index
+                If frmMain.dgvAccessData.CurrentRow IsNot Nothing Then intStartRow = frmMain.dgvAccessData.CurrentRow.Index
             End If
             ' Mirrors btnSearch_Click; change both together.
             If Me.rbSearchCond03.Checked Then

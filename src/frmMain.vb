@@ -169,10 +169,10 @@ Handles dgvAccessData.CellPainting
             myCatalog.ActiveConnection = "Provider=" & strConnectType & ";Data Source=" & _
                   txtConnectDB.Text & ";"
         Catch e As Exception
-            ' The password prompt depends on this exact provider message text. A message in
-            ' another language goes to Case Else.
-            Select Case e.Message
-                Case "パスワードが正しくありません。"
+            ' The password prompt depends on the provider's error code for a failed
+            ' authentication (0x80040E4D), which is the same in every language.
+            Select Case e.HResult
+                Case &H80040E4D
                     ' This repeats until a connection succeeds or the dialog is cancelled. Each
                     ' failed password shows its error and asks again.
                     Do
@@ -192,6 +192,7 @@ Handles dgvAccessData.CellPainting
                     Loop
                 Case Else
                     MessageBox.Show(e.Message)
+                    Exit Sub
             End Select
         End Try
 

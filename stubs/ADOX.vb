@@ -4,12 +4,22 @@
 Namespace Global.ADOX
 
     Public Class Catalog
-        Public ReadOnly Property Tables As New List(Of Table)
+        Private myTables As List(Of Table)
+
+        ''' <summary>
+        ''' As in ADOX, reading the tables of a catalog that never connected throws.
+        ''' </summary>
+        Public ReadOnly Property Tables As List(Of Table)
+            Get
+                If myTables Is Nothing Then Throw New InvalidOperationException("オブジェクトが閉じている場合は、操作は許可されません。")
+                Return myTables
+            End Get
+        End Property
 
         Public WriteOnly Property ActiveConnection As String
             Set(ByVal value As String)
                 Dim strPath As String = AccessTableViewer.MdbTools.Open(value)
-                Tables.Clear()
+                myTables = New List(Of Table)
                 For Each strName As String In AccessTableViewer.MdbTools.List(strPath, "table")
                     Tables.Add(New Table With {.Name = strName, .Type = "TABLE"})
                 Next

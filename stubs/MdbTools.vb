@@ -19,7 +19,7 @@ Friend Module MdbTools
         myBuilder.TryGetValue("Jet OLEDB:Database Password", objPassword)
         strStored = StoredPassword(strPath)
         If strStored <> "" And strStored <> CStr(objPassword) Then
-            Throw New Exception("パスワードが正しくありません。")
+            Throw New Runtime.InteropServices.COMException("パスワードが正しくありません。", &H80040E4D)
         End If
         Return strPath
     End Function
